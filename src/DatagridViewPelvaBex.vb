@@ -1,0 +1,27 @@
+Public Class DatagridViewPelvaBex
+
+    Private Sub DatagridViewPelvaBex_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles MyBase.CellEndEdit
+
+        Try
+
+            ' Tab moves right; Up returns to the edited row when Enter has already moved down.
+            SendKeys.Send("{Tab}")
+            SendKeys.Send("{Up}")
+
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub GarvedexDatagrid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+
+        If e.KeyCode = Keys.Enter Then
+            SendKeys.Send("{Tab}")
+            ' Stops the grid's own Enter handling, so Enter moves right, not down.
+            e.Handled = True
+        End If
+
+    End Sub
+
+End Class
