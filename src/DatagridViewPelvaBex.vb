@@ -24,4 +24,12 @@ Public Class DatagridViewPelvaBex
 
     End Sub
 
+    Protected Overrides Function ProcessDataGridViewKey(ByVal e As System.Windows.Forms.KeyEventArgs) As Boolean
+
+        ' A key that a KeyDown handler has handled is not handled again by the grid.
+        If e.Handled Then Return True
+        Return MyBase.ProcessDataGridViewKey(e)
+
+    End Function
+
 End Class
