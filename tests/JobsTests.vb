@@ -60,7 +60,7 @@ Public Class JobsTests
 
     <Fact>
     Public Sub CaptionMovesIntoTheGridCentredAtLoad()
-        Dim form As New Form With {.Width = 800}
+        Dim form As New Form
         Dim control As New DatagridViewPelvaBex.UserControl2
         Dim grid = control.Controls("DataGridView1")
         Dim caption = control.Controls("LabCaption")
