@@ -1,10 +1,13 @@
 Public Class DatagridViewPelvaBex
 
+    Private EnterEndsEdit As Boolean
+
     Private Sub DatagridViewPelvaBex_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles MyBase.CellEndEdit
 
         Try
 
-            ' Tab moves right; Up returns to the edited row when Enter has already moved down.
+            ' Only an edit ended by Enter: Tab moves right; Up returns to the edited row when Enter has already moved down.
+            If Not EnterEndsEdit Then Exit Sub
             SendKeys.Send("{Tab}")
             SendKeys.Send("{Up}")
 
@@ -23,6 +26,15 @@ Public Class DatagridViewPelvaBex
         End If
 
     End Sub
+
+    Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean
+
+        ' Notes, for CellEndEdit, whether Enter is the key that ends an edit.
+        EnterEndsEdit = (keyData = Keys.Enter)
+        ProcessDialogKey = MyBase.ProcessDialogKey(keyData)
+        EnterEndsEdit = False
+
+    End Function
 
     Protected Overrides Function ProcessDataGridViewKey(ByVal e As System.Windows.Forms.KeyEventArgs) As Boolean
 

@@ -59,6 +59,17 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Public Sub TabEndingAnEditMovesOneCellRightOnTheSameRow()
+        Dim form As New Form
+        Dim grid = ShowGrid(form)
+        RunSteps(form, Sub() grid.CurrentCell = grid(0, 1), Sub() SendKeys.Send("42"), Sub() SendKeys.Send("{TAB}"),
+                       Sub()
+                           Assert.Equal("42", grid(0, 1).Value)
+                           Assert.Equal(New Point(1, 1), grid.CurrentCellAddress)
+                       End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CaptionMovesIntoTheGridCentredAtLoad()
         Dim form As New Form
         Dim control As New DatagridViewPelvaBex.UserControl2
