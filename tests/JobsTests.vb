@@ -47,22 +47,13 @@ Public Class JobsTests
                        Sub() Assert.Equal(New Point(1, 0), grid.CurrentCellAddress))
     End Sub
 
-    <Fact>
-    Public Sub EnterEndingAnEditKeepsTheValueAndMovesRight()
+    <Theory>
+    <InlineData("{ENTER}")>
+    <InlineData("{TAB}")>
+    Public Sub EndingAnEditKeepsTheValueAndMovesOneCellRightOnTheSameRow(ByVal key As String)
         Dim form As New Form
         Dim grid = ShowGrid(form)
-        RunSteps(form, Sub() SendKeys.Send("42"), Sub() SendKeys.Send("{ENTER}"),
-                       Sub()
-                           Assert.Equal("42", grid(0, 0).Value)
-                           Assert.Equal(New Point(1, 0), grid.CurrentCellAddress)
-                       End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub TabEndingAnEditMovesOneCellRightOnTheSameRow()
-        Dim form As New Form
-        Dim grid = ShowGrid(form)
-        RunSteps(form, Sub() grid.CurrentCell = grid(0, 1), Sub() SendKeys.Send("42"), Sub() SendKeys.Send("{TAB}"),
+        RunSteps(form, Sub() grid.CurrentCell = grid(0, 1), Sub() SendKeys.Send("42"), Sub() SendKeys.Send(key),
                        Sub()
                            Assert.Equal("42", grid(0, 1).Value)
                            Assert.Equal(New Point(1, 1), grid.CurrentCellAddress)
